@@ -1,0 +1,8 @@
+using System.Windows;
+
+namespace Knots
+{
+    public partial class App : Application
+    {
+    }
+}

@@ -1,0 +1,361 @@
+using System;
+using System.Windows;
+using System.Windows.Controls;
+using System.Windows.Media;
+using Xceed.Wpf;
+using HelixToolkit.Wpf;
+using Knots.KnotReps;
+using Knots.Controls;
+using System.Windows.Media.Media3D;
+
+using Logic = Knots.MainWindow;
+using Xceed.Wpf.Toolkit;
+
+namespace Knots.Controls
+{
+    ///<summary>
+    /// The new knot window.
+    ///</summary>
+    public partial class NewKnotWindow : Window
+    {
+        ///<summary>
+        /// The standard size
+        ///</summary>
+        private readonly double stdSize = 240.0;
+        ///<summary>
+        /// Types knot dialog combobox
+        ///</summary>
+        private string[] types;
+        ///<summary>
+        /// 3D viewport
+        ///</summary>
+        private HelixViewport3D viewPort;
+        ///<summary>
+        /// main panel
+        ///</summary>
+        private StackPanel panel;
+        ///<summary>
+        /// Toroid values
+        ///</summary>
+        private ToroidValuesGrid val;
+        ///<summary>
+        /// Toroid boxes
+        ///</summary>
+        private ToroidBoxesGrid box;
+        ///<summary>
+        /// Trochoid values
+        ///</summary>
+        private TrochoidValuesGrid val1;
+        ///<summary>
+        /// Trochoid boxes
+        ///</summary>
+        private TrochoidBoxesGrid box1;
+        ///<summary>
+        /// Epitrochoid values
+        ///</summary>
+        private EpitrochoidValuesGrid val2;
+        ///<summary>
+        /// Epitrochoid boxes
+        ///</summary>
+        private EpitrochoidBoxesGrid box2;
+        ///<summary>
+        /// Torus values
+        ///</summary>
+        private TorusValuesGrid val3;
+        ///<summary>
+        /// Torus boxes
+        ///</summary>
+        private TorusBoxesGrid box3;
+        ///<summary>
+        /// Color of a knot
+        ///</summary>
+        private Color color;
+        ///<summary>
+        /// main window
+        ///</summary>
+        private MainWindow window;
+        ///<summary>
+        /// color of a knot
+        ///</summary>
+        ///<value>
+        /// assigns value
+        ///</value>
+        ///<returns>
+        /// color of a knot
+        ///</returns>
+        public Color Color
+        {
+            set { this.color = value; }
+            get { return color; }
+        }
+        ///<summary>
+        /// main window
+        ///</summary>
+        ///<value>
+        /// assigns value
+        ///</value>
+        ///<returns>
+        /// main window
+        ///</returns>
+        public MainWindow Window
+        {
+            set { this.window = value; }
+            get { return window; }
+        }
+        ///<summary>
+        /// The panel
+        ///</summary>
+        ///<value>
+        /// assigns value
+        ///</value>
+        ///<returns>
+        /// The panel
+        ///</returns>
+        public StackPanel Panel
+        {
+            set { this.panel = value; }
+            get { return panel; }
+        }
+        ///<summary>
+        /// The 3D viewport
+        ///</summary>
+        ///<value>
+        /// assigns value
+        ///</value>
+        ///<returns>
+        /// The 3D viewport
+        ///</returns>
+        public HelixViewport3D ViewPort
+        {
+            set { this.viewPort = value; }
+            get { return viewPort; }
+        }
+        ///<summary>
+        /// The new window
+        ///</summary>
+        ///<param name="pan"> main panel</param>
+        public NewKnotWindow(StackPanel pan)
+        {
+            // InitializeComponent must run first, because every control used below (Combo, Picker,
+            // InsertRow, MainGrid) is created by it.
+            InitializeComponent();
+            this.Window = new MainWindow();
+            // The order of these names fixes the Combo indices that both switch statements rely
+            // on: 0 Toroid, 1 Trochoid, 2 Epitrochoid, 3 Torus.
+            this.types = new string[4]{
+                "Toroid",
+                "Trochoid",
+                "Epitrochoid",
+                "Torus"
+            };
+            this.Panel = pan;
+            // The XAML binds the ComboBox ItemsSource to Types, so the DataContext is set only
+            // after the types array is filled.
+            this.DataContext = this;
+        }
+        ///<summary>
+        /// Types of knots
+        ///</summary>
+        ///<value>
+        /// assigns value
+        ///</value>
+        ///<returns>
+        /// Types of knots
+        ///</returns>
+        public String[] Types
+        {
+            set { this.types = value; }
+            get { return types; }
+        }
+        ///<summary>
+        /// Combobox selection changed
+        ///</summary>
+        ///<param name="sender"> sender</param>
+        ///<param name="e"> event</param>
+        private void ComboSelectionChanged(object sender, System.Windows.Controls.SelectionChangedEventArgs e)
+        {
+            /// <summary>
+            /// Types of knots
+            /// </summary>
+            switch (Combo.SelectedIndex)
+            {
+                /// <summary>
+                /// Toroid
+                /// </summary>
+                case 0:
+                    {
+                        // Row 5 is InsertRow, which has zero height until a family is chosen. The
+                        // dialog grows by the same amount as the row: 240 + 180 = 420.
+                        InsertRow.Height = new GridLength(180);
+                        MainDialog.Height = this.stdSize + InsertRow.Height.Value;
+                        val = new ToroidValuesGrid();
+                        box = new ToroidBoxesGrid();
+                        MainGrid.Children.Add(val);
+                        MainGrid.Children.Add(box);
+                        // Value grids go in column 1 under the labels and box grids in column 3
+                        // under the inputs, both in the inserted row 5.
+                        Grid.SetColumn(val, 1);
+                        Grid.SetRow(val, 5);
+                        Grid.SetColumn(box, 3);
+                        Grid.SetRow(box, 5);
+                        break;
+                    }
+                /// <summary>
+                /// Trochoid
+                /// </summary>
+                case 1:
+                    {
+                        // 240 + 215 = 455 for the Trochoid parameters.
+                        InsertRow.Height = new GridLength(215);
+                        MainDialog.Height = this.stdSize + InsertRow.Height.Value;
+                        val1 = new TrochoidValuesGrid();
+                        box1 = new TrochoidBoxesGrid();
+                        MainGrid.Children.Add(val1);
+                        MainGrid.Children.Add(box1);
+                        Grid.SetColumn(val1, 1);
+                        Grid.SetRow(val1, 5);
+                        Grid.SetColumn(box1, 3);
+                        Grid.SetRow(box1, 5);
+                        break;
+                    }
+                /// <summary>
+                /// Epitrochoid
+                /// </summary>
+                case 2:
+                    {
+                        // 240 + 260 = 500 for the six Epitrochoid parameters.
+                        InsertRow.Height = new GridLength(260);
+                        MainDialog.Height = this.stdSize + InsertRow.Height.Value;
+                        val2 = new EpitrochoidValuesGrid();
+                        box2 = new EpitrochoidBoxesGrid();
+                        MainGrid.Children.Add(val2);
+                        MainGrid.Children.Add(box2);
+                        Grid.SetColumn(val2, 1);
+                        Grid.SetRow(val2, 5);
+                        Grid.SetColumn(box2, 3);
+                        Grid.SetRow(box2, 5);
+                        break;
+                    }
+                /// <summary>
+                /// Torus
+                /// </summary>
+                case 3:
+                    {
+                        // 240 + 125 = 365 for the three Torus parameters.
+                        InsertRow.Height = new GridLength(125);
+                        MainDialog.Height = this.stdSize + InsertRow.Height.Value;
+                        val3 = new TorusValuesGrid();
+                        box3 = new TorusBoxesGrid();
+                        MainGrid.Children.Add(val3);
+                        MainGrid.Children.Add(box3);
+                        Grid.SetColumn(val3, 1);
+                        Grid.SetRow(val3, 5);
+                        Grid.SetColumn(box3, 3);
+                        Grid.SetRow(box3, 5);
+                        break;
+                    }
+            }
+        }
+        /// <summary>
+        /// Button for closing the dialog
+        /// </summary>
+        ///<param name="sender"> sender</param>
+        ///<param name="e"> event</param>
+        private void CanBtn_Click(object sender, RoutedEventArgs e)
+        {
+            this.Close();
+        }
+        ///<summary>
+        /// OK Button, to create a knot
+        ///</summary>
+        ///<param name="sender"> sender</param>
+        ///<param name="e"> event</param>
+        private void OKBtn_Click(object sender, RoutedEventArgs e)
+        {
+            // SelectedIndex is -1 when no family was chosen. That falls to the default branch,
+            // which closes the dialog without creating a knot.
+            switch (Combo.SelectedIndex)
+            {
+                case 0:
+                    Knot knot = new ToroidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box.PTextBox.Text), Convert.ToDouble(box.QTextBox.Text),
+                        Convert.ToDouble(box.InnerTextBox.Text), Convert.ToDouble(box.OuterTextBox.Text), Picker.SelectedColor.ToString());
+                    // ViewPort must be set before PaintTube, because PaintTube adds the tube to
+                    // that viewport.
+                    knot.ViewPort = this.ViewPort;
+                    knot.Panel = this.Panel;
+                    knot.PaintTube();
+                    this.Window.Knots.Add(knot);
+
+                    break;
+                case 1:
+                    Knot knot1 = new TrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box1.ATextBox.Text), Convert.ToDouble(box1.BTextBox.Text),
+                        Convert.ToDouble(box1.CTextBox.Text), Convert.ToDouble(box1.DTextBox.Text), Convert.ToDouble(box1.ETextBox.Text), Picker.SelectedColor.ToString());
+                    knot1.ViewPort = this.ViewPort;
+                    knot1.Panel = this.Panel;
+                    knot1.PaintTube();
+                    this.Window.Knots.Add(knot1);
+                    // Knot.Color does not change Tube.Fill. The visible fill comes from the colour
+                    // string passed to the constructor.
+                    knot1.Color = this.Color;
+
+                    break;
+                case 2:
+                    Knot knot2 = new EpitrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box2.MTextBox.Text), Convert.ToDouble(box2.NTextBox.Text),
+                        Convert.ToDouble(box2.PTextBox.Text), Convert.ToDouble(box2.QTextBox.Text), Convert.ToDouble(box2.RTextBox.Text), Convert.ToDouble(box2.TTextBox.Text), Picker.SelectedColor.ToString());
+                    knot2.Panel = this.Panel;
+                    knot2.ViewPort = this.ViewPort;
+                    knot2.PaintTube();
+                    this.Window.Knots.Add(knot2);
+                    knot2.Color = this.Color;
+
+                    break;
+                case 3:
+                    Knot knot3 = new TorusKnot(NameTextBox.Text, Panel, Convert.ToDouble(box3.PTextBox.Text), Convert.ToDouble(box3.QTextBox.Text),
+                        Convert.ToDouble(box3.RTextBox.Text), Picker.SelectedColor.ToString());
+
+                    knot3.Panel = this.Panel;
+                    knot3.ViewPort = this.ViewPort;
+                    knot3.PaintTube();
+                    this.Window.Knots.Add(knot3);
+                    knot3.Color = this.Color;
+
+                    break;
+                default:
+                    this.Close();
+                    break;
+            }
+
+        }
+        ///<summary>
+        /// Color change button
+        ///</summary>
+        ///<param name="sender"> sender</param>
+        ///<param name="e"> event</param>
+        private void ColorBtn_Click(object sender, RoutedEventArgs e)
+        {
+            ColorPicker cPicker = new ColorPicker();
+            cPicker.IsOpen = true;
+        }
+        ///<summary>
+        /// Color changed event
+        ///</summary>
+        ///<param name="sender"> sender</param>
+        ///<param name="e"> event</param>
+        private void Color_Changed(object sender, RoutedPropertyChangedEventArgs<System.Windows.Media.Color> e)
+        {
+            /// <summary>
+            /// color and submitted color change
+            /// </summary>
+            Color = e.NewValue;
+        }
+        ///<summary>
+        /// Selected new color
+        ///</summary>
+        ///<param name="sender"> sender</param>
+        ///<param name="e"> event</param>
+        private void NewColor(object sender, ContextMenuEventArgs e)
+        {
+            System.Windows.MessageBox.Show("nu");
+        }
+    }
+}
