@@ -106,9 +106,49 @@ namespace Knots
             d.Show();
         }
 
+        /// <summary>
+        /// Replaces the scene with the one that SceneToXml wrote to filename.
+        /// </summary>
         public void OpenScene(string filename)
         {
-
+            XmlDocument doc = new XmlDocument();
+            doc.Load(filename);
+            NewProject_Click(this, null);
+            foreach (XmlElement el in doc.SelectNodes("scene/knots/*"))
+            {
+                // SceneToXml writes the numbers in the current culture, so they are read in it.
+                Func<string, double> num = n => double.Parse(el[n].InnerText, System.Globalization.CultureInfo.CurrentCulture);
+                string color = el["Color"].InnerText;
+                Knot k;
+                switch (el.GetAttribute("type"))
+                {
+                    case "Toroid":
+                        k = new KnotReps.ToroidKnot(el.Name, KnotsPanel, num("P"), num("Q"), num("InnerR"), num("OuterR"), color);
+                        break;
+                    case "Trochoid":
+                        k = new KnotReps.TrochoidKnot(el.Name, KnotsPanel, num("A"), num("B"), num("C"), num("D"), num("E"), color);
+                        break;
+                    case "Epitrochoid":
+                        k = new KnotReps.EpitrochoidKnot(el.Name, KnotsPanel, num("M"), num("N"), num("P"), num("Q"), num("H"), num("T"), color);
+                        break;
+                    case "Torus":
+                        k = new KnotReps.TorusKnot(el.Name, KnotsPanel, num("P"), num("Q"), num("R"), color);
+                        break;
+                    default:
+                        continue;
+                }
+                k.Min = num("Min");
+                k.Max = num("Max");
+                // The position and the diameter go through ConvertProperty, as the sliders do.
+                k.ConvertProperty("X Coordinate", num("X"));
+                k.ConvertProperty("Y Coordinate", num("Y"));
+                k.ConvertProperty("Z Coordinate", num("Z"));
+                k.ConvertProperty("Diameter", num("Diameter"));
+                k.CreatePoints();
+                k.ViewPort = MainViewPort;
+                k.PaintTube();
+                Knots.Add(k);
+            }
         }
 
         public void SceneToXml(string filename)
@@ -216,7 +256,14 @@ namespace Knots
 
         private void OpenProject_Click(object sender, RoutedEventArgs e)
         {
-            OpenScene("abc");
+            OpenFileDialog ofd = new OpenFileDialog();
+            ofd.Filter = "xml files (*.xml)|*.xml";
+            ofd.ShowDialog();
+            // An empty name means the dialog was cancelled, and the scene stays as it is.
+            if (ofd.FileName != "")
+            {
+                OpenScene(ofd.FileName);
+            }
         }
 
         private void About_Click(object sender, RoutedEventArgs e)

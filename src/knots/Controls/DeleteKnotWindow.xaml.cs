@@ -30,8 +30,8 @@ namespace Knots.Controls
         public DeleteKnotWindow(string[] kntz)
         {
             InitializeComponent();
-	    DataContext = this;
             this.Knots = kntz;
+	    DataContext = this;
         }
 
         private void CanBtn_Click(object sender, RoutedEventArgs e)
@@ -51,6 +51,10 @@ namespace Knots.Controls
                 Knot k = Window.Knots[Selector.SelectedIndex];
                 Window.Knots.Remove(k);
                 k.removeKnot();
+                // The list follows the main window's knots again, so that the next choice matches
+                // its index there.
+                Knots = Window.Knots.Select(kn => kn.Name).ToArray();
+                Selector.ItemsSource = Knots;
                 return;
             }
             MessageBox.Show("Impossible to delete knot");

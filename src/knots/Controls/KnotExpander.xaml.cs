@@ -36,10 +36,12 @@ namespace Knots.Controls
         }
 
         /// <summary>
-        /// Removal is delegated to the knot itself.
+        /// The knot leaves the main window's list while this expander is still in that window, then
+        /// removes its tube and this expander itself.
         /// </summary>
         private void DeleteKnotBtn_Click(object sender, RoutedEventArgs e)
         {
+            ((MainWindow)Window.GetWindow(this)).Knots.Remove(this.Knot);
             this.Knot.removeKnot();
         }
     }

@@ -139,7 +139,6 @@ namespace Knots.Controls
             // InitializeComponent must run first, because every control used below (Combo, Picker,
             // InsertRow, MainGrid) is created by it.
             InitializeComponent();
-            this.Window = new MainWindow();
             // The order of these names fixes the Combo indices that both switch statements rely
             // on: 0 Toroid, 1 Trochoid, 2 Epitrochoid, 3 Torus.
             this.types = new string[4]{
