@@ -10,7 +10,7 @@ passed=0 failed=0 status=0
 for screen in 240x320 320x240 240x400 800x600; do
   results="bin/results-$screen.xml"
   rm -f "$results"
-  xvfb-run -a -s "-screen 0 ${screen}x24" sh -c 'matchbox-window-manager -use_titlebar no & sleep 1
+  xvfb-run -a -s "-screen 0 ${screen}x24" sh -c 'matchbox-window-manager -use_titlebar no 2>/dev/null & sleep 1
     exec timeout 600 mono "$0" bin/Debug/net48/Tests.dll -noshadow -parallel none -trait "Screen=$1" -xml "$2"' \
     "$runner" "$screen" "$results" || status=1
   [ -f "$results" ] || { echo "no results for screen $screen"; status=1; continue; }
