@@ -24,6 +24,13 @@ Public Module Driver
         End Get
     End Property
 
+    ''' <summary>The menu's six category buttons, in the order of tipo "1" to "6".</summary>
+    Public ReadOnly Property CategoryButtons As PictureBox()
+        Get
+            Return {Menu.PictureBox7, Menu.PictureBox9, Menu.PictureBox11, Menu.PictureBox13, Menu.PictureBox15, Menu.PictureBox17}
+        End Get
+    End Property
+
     Public Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
         target.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {e})
     End Sub

@@ -6,7 +6,7 @@ Public Class KnotViewTests
     Public Sub EveryListedKnotOpensWithItsNameDescriptionAndFirstPhoto()
         Dim opened As New List(Of String)
         RunProgram(Sub(shown)
-                       For Each button In {Menu.PictureBox7, Menu.PictureBox9, Menu.PictureBox11, Menu.PictureBox13, Menu.PictureBox15, Menu.PictureBox17}
+                       For Each button In CategoryButtons
                            OpenCategory(button, Sub()
                                                     For Each name As String In KnotList.ListBox1.Items
                                                         ChooseKnot(name, Sub()

@@ -17,7 +17,7 @@ Public Class MenuTests
     Public Sub EachCategoryButtonListsItsKnotsAndTheCloseButtonGoesBack()
         Dim categories As New Dictionary(Of String, String())
         RunProgram(Sub(shown)
-                       For Each button In {Menu.PictureBox7, Menu.PictureBox9, Menu.PictureBox11, Menu.PictureBox13, Menu.PictureBox15, Menu.PictureBox17}
+                       For Each button In CategoryButtons
                            OpenCategory(button, Sub()
                                                     categories(Menu.tipo) = KnotList.ListBox1.Items.Cast(Of String)().ToArray()
                                                     Click(KnotList.Button1)
