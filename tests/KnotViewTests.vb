@@ -64,6 +64,14 @@ Public Class KnotViewTests
                                Assert.Equal(index < photos - 1, KnotView.Timer1.Enabled)
                            Next
                            Assert.False(KnotView.PictureBox10.Visible)
+                           ' The next arrow reaches the last photo before the tick does.
+                           Click(KnotView.PictureBox11)
+                           For index = 1 To photos - 1
+                               Click(KnotView.PictureBox10)
+                           Next
+                           Raise(KnotView.Timer1, "Tick", EventArgs.Empty)
+                           AssertShowsOnly(photos - 1)
+                           Assert.False(KnotView.Timer1.Enabled)
                        End Sub)
     End Sub
 

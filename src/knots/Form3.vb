@@ -470,11 +470,14 @@ Public Class Form3
 
     ''' <summary>
     ''' Moves one step per tick and stops the timer once the last step (foto - 1) is on screen. The
-    ''' check comes after the move, so the last step is still shown.
+    ''' check comes after the move, so the last step is still shown. A step reached with the next
+    ''' arrow before the tick is not passed: at the last step the tick only stops the timer.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        index = index + 1
-        visualizza()
+        If index < foto - 1 Then
+            index = index + 1
+            visualizza()
+        End If
         If index = foto - 1 Then
             Timer1.Enabled = False
         End If
