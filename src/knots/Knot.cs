@@ -626,37 +626,31 @@ namespace Knots
                     break;
                 case "X Coordinate":
                     this.X = val;
-                    // The translation is built from all three stored coordinates, so moving one
-                    // axis keeps the other two.
-                    TranslateTransform3D tran = new TranslateTransform3D(X, Y, Z);
-                    Tube.Transform = tran;
+                    // Place builds the translation from all three stored coordinates, so moving one
+                    // axis keeps the other two, and it keeps the rotations as well.
+                    Place();
                     break;
                 case "Y Coordinate":
                     this.Y = val;
-                    TranslateTransform3D trans = new TranslateTransform3D(X, Y, Z);
-                    Tube.Transform = trans;
+                    Place();
                     break;
                 case "Z Coordinate":
                     this.Z = val;
-                    TranslateTransform3D tra = new TranslateTransform3D(X, Y, Z);
-                    tube.Transform = tra;
+                    Place();
                     break;
                 case "X Rotation":
-                    // Each rotation replaces Tube.Transform with a single rotation of val degrees
-                    // about the point (X, Y, Z). Any previous transform on the tube is discarded.
-                    AxisAngleRotation3D xrot = new AxisAngleRotation3D(new Vector3D(1, 0, 0), val);
-                    RotateTransform3D rotateX = new RotateTransform3D(xrot, new Point3D(this.X, this.Y, this.Z));
-                    tube.Transform = rotateX;
+                    // Each rotation is stored, and Place turns the tube by all three about the
+                    // point (X, Y, Z) after moving it there.
+                    this.Xrot = val;
+                    Place();
                     break;
                 case "Y Rotation":
-                    AxisAngleRotation3D yrot = new AxisAngleRotation3D(new Vector3D(0, 1, 0), val);
-                    RotateTransform3D rotateY = new RotateTransform3D(yrot, new Point3D(this.X, this.Y, this.Z));
-                    tube.Transform = rotateY;
+                    this.Yrot = val;
+                    Place();
                     break;
                 case "Z Rotation":
-                    AxisAngleRotation3D zrot = new AxisAngleRotation3D(new Vector3D(0, 0, 1), val);
-                    RotateTransform3D rotateZ = new RotateTransform3D(zrot, new Point3D(this.X, this.Y, this.Z));
-                    tube.Transform = rotateZ;
+                    this.Zrot = val;
+                    Place();
                     break;
                 case "Diameter":
                     this.Diameter = (double)val;
@@ -665,6 +659,22 @@ namespace Knots
                     break;
             }
 
+        }
+        /// <summary>
+        /// Sets the tube's transform: the translation, then the stored X, Y and Z rotations about
+        /// the point (X, Y, Z), so that neither a move nor a turn undoes the other.
+        /// </summary>
+        private void Place()
+        {
+            Transform3DGroup group = new Transform3DGroup();
+            group.Children.Add(new TranslateTransform3D(X, Y, Z));
+            AxisAngleRotation3D xrot = new AxisAngleRotation3D(new Vector3D(1, 0, 0), this.Xrot);
+            group.Children.Add(new RotateTransform3D(xrot, new Point3D(this.X, this.Y, this.Z)));
+            AxisAngleRotation3D yrot = new AxisAngleRotation3D(new Vector3D(0, 1, 0), this.Yrot);
+            group.Children.Add(new RotateTransform3D(yrot, new Point3D(this.X, this.Y, this.Z)));
+            AxisAngleRotation3D zrot = new AxisAngleRotation3D(new Vector3D(0, 0, 1), this.Zrot);
+            group.Children.Add(new RotateTransform3D(zrot, new Point3D(this.X, this.Y, this.Z)));
+            tube.Transform = group;
         }
         /// <summary>
         /// Removing knot

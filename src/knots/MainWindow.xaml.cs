@@ -119,30 +119,35 @@ namespace Knots
                 // SceneToXml writes the numbers in the current culture, so they are read in it.
                 Func<string, double> num = n => double.Parse(el[n].InnerText, System.Globalization.CultureInfo.CurrentCulture);
                 string color = el["Color"].InnerText;
+                string name = XmlConvert.DecodeName(el.Name);
                 Knot k;
                 switch (el.GetAttribute("type"))
                 {
                     case "Toroid":
-                        k = new KnotReps.ToroidKnot(el.Name, KnotsPanel, num("P"), num("Q"), num("InnerR"), num("OuterR"), color);
+                        k = new KnotReps.ToroidKnot(name, KnotsPanel, num("P"), num("Q"), num("InnerR"), num("OuterR"), color);
                         break;
                     case "Trochoid":
-                        k = new KnotReps.TrochoidKnot(el.Name, KnotsPanel, num("A"), num("B"), num("C"), num("D"), num("E"), color);
+                        k = new KnotReps.TrochoidKnot(name, KnotsPanel, num("A"), num("B"), num("C"), num("D"), num("E"), color);
                         break;
                     case "Epitrochoid":
-                        k = new KnotReps.EpitrochoidKnot(el.Name, KnotsPanel, num("M"), num("N"), num("P"), num("Q"), num("H"), num("T"), color);
+                        k = new KnotReps.EpitrochoidKnot(name, KnotsPanel, num("M"), num("N"), num("P"), num("Q"), num("H"), num("T"), color);
                         break;
                     case "Torus":
-                        k = new KnotReps.TorusKnot(el.Name, KnotsPanel, num("P"), num("Q"), num("R"), color);
+                        k = new KnotReps.TorusKnot(name, KnotsPanel, num("P"), num("Q"), num("R"), color);
                         break;
                     default:
                         continue;
                 }
                 k.Min = num("Min");
                 k.Max = num("Max");
-                // The position and the diameter go through ConvertProperty, as the sliders do.
+                // The position, the rotations and the diameter go through ConvertProperty, as the
+                // sliders do.
                 k.ConvertProperty("X Coordinate", num("X"));
                 k.ConvertProperty("Y Coordinate", num("Y"));
                 k.ConvertProperty("Z Coordinate", num("Z"));
+                k.ConvertProperty("X Rotation", num("Xrot"));
+                k.ConvertProperty("Y Rotation", num("Yrot"));
+                k.ConvertProperty("Z Rotation", num("Zrot"));
                 k.ConvertProperty("Diameter", num("Diameter"));
                 k.CreatePoints();
                 k.ViewPort = MainViewPort;
@@ -164,9 +169,10 @@ namespace Knots
             w.WriteStartElement("knots");
             foreach (Knot k in Knots)
             {
-                // The knot name becomes an element name, so it has to be a valid XML name; a name
-                // with spaces, or one that starts with a digit, makes the writer throw.
-                w.WriteStartElement(k.Name);
+                // The knot name becomes an element name. XmlConvert escapes what an XML name cannot
+                // hold, such as a space or a leading digit, and OpenScene reads it back with
+                // DecodeName.
+                w.WriteStartElement(XmlConvert.EncodeLocalName(k.Name));
                 // Both branch chains must keep the same order: a subclass must be tested before
                 // its base class, or the base type's tag and fields would be written in its place.
                 if (k is KnotReps.ToroidKnot)

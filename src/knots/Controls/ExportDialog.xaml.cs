@@ -1,9 +1,12 @@
 using HelixToolkit.Wpf;
 using System;
+using System.IO;
 using System.Linq;
 using System.Text;
 using System.Windows;
 using System.Windows.Controls;
+using System.Windows.Media;
+using System.Windows.Media.Imaging;
 
 namespace Knots.Controls
 {
@@ -64,7 +67,22 @@ namespace Knots.Controls
             // Empty until a file has been chosen, so export cannot run without a path.
             if (fileName.Length > 0)
             {
-                ViewPort.Export(fileName);
+                // The viewport is drawn, whole and white around it, into a picture of the chosen
+                // width and height, and saved as JPG.
+                string[] size = ResolutionCombo.SelectedItem.ToString().Split('x');
+                Rect picture = new Rect(0, 0, int.Parse(size[0]), int.Parse(size[1]));
+                DrawingVisual drawing = new DrawingVisual();
+                using (DrawingContext dc = drawing.RenderOpen())
+                {
+                    dc.DrawRectangle(Brushes.White, null, picture);
+                    dc.DrawRectangle(new VisualBrush(ViewPort) { Stretch = Stretch.Uniform }, null, picture);
+                }
+                RenderTargetBitmap bitmap = new RenderTargetBitmap((int)picture.Width, (int)picture.Height, 96, 96, PixelFormats.Pbgra32);
+                bitmap.Render(drawing);
+                JpegBitmapEncoder jpg = new JpegBitmapEncoder();
+                jpg.Frames.Add(BitmapFrame.Create(bitmap));
+                using (FileStream file = File.Create(fileName))
+                    jpg.Save(file);
                 Close();
             }
             else

@@ -176,6 +176,11 @@ namespace Knots.Controls
             /// <summary>
             /// Types of knots
             /// </summary>
+            // Grids of a family chosen before are taken out of row 5 first, so that only the new
+            // ones show there.
+            for (int i = MainGrid.Children.Count - 1; i >= 0; i--)
+                if (Grid.GetRow(MainGrid.Children[i]) == 5)
+                    MainGrid.Children.RemoveAt(i);
             switch (Combo.SelectedIndex)
             {
                 /// <summary>
@@ -271,57 +276,66 @@ namespace Knots.Controls
         ///<param name="e"> event</param>
         private void OKBtn_Click(object sender, RoutedEventArgs e)
         {
-            // SelectedIndex is -1 when no family was chosen. That falls to the default branch,
-            // which closes the dialog without creating a knot.
-            switch (Combo.SelectedIndex)
+            // A parameter box that is empty or holds no number fails Convert.ToDouble before any
+            // knot is made; the user is told, and the dialog stays open to mend it.
+            try
             {
-                case 0:
-                    Knot knot = new ToroidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box.PTextBox.Text), Convert.ToDouble(box.QTextBox.Text),
-                        Convert.ToDouble(box.InnerTextBox.Text), Convert.ToDouble(box.OuterTextBox.Text), Picker.SelectedColor.ToString());
-                    // ViewPort must be set before PaintTube, because PaintTube adds the tube to
-                    // that viewport.
-                    knot.ViewPort = this.ViewPort;
-                    knot.Panel = this.Panel;
-                    knot.PaintTube();
-                    this.Window.Knots.Add(knot);
+                // SelectedIndex is -1 when no family was chosen. That falls to the default branch,
+                // which closes the dialog without creating a knot.
+                switch (Combo.SelectedIndex)
+                {
+                    case 0:
+                        Knot knot = new ToroidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box.PTextBox.Text), Convert.ToDouble(box.QTextBox.Text),
+                            Convert.ToDouble(box.InnerTextBox.Text), Convert.ToDouble(box.OuterTextBox.Text), Picker.SelectedColor.ToString());
+                        // ViewPort must be set before PaintTube, because PaintTube adds the tube to
+                        // that viewport.
+                        knot.ViewPort = this.ViewPort;
+                        knot.Panel = this.Panel;
+                        knot.PaintTube();
+                        this.Window.Knots.Add(knot);
 
-                    break;
-                case 1:
-                    Knot knot1 = new TrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box1.ATextBox.Text), Convert.ToDouble(box1.BTextBox.Text),
-                        Convert.ToDouble(box1.CTextBox.Text), Convert.ToDouble(box1.DTextBox.Text), Convert.ToDouble(box1.ETextBox.Text), Picker.SelectedColor.ToString());
-                    knot1.ViewPort = this.ViewPort;
-                    knot1.Panel = this.Panel;
-                    knot1.PaintTube();
-                    this.Window.Knots.Add(knot1);
-                    // Knot.Color does not change Tube.Fill. The visible fill comes from the colour
-                    // string passed to the constructor.
-                    knot1.Color = this.Color;
+                        break;
+                    case 1:
+                        Knot knot1 = new TrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box1.ATextBox.Text), Convert.ToDouble(box1.BTextBox.Text),
+                            Convert.ToDouble(box1.CTextBox.Text), Convert.ToDouble(box1.DTextBox.Text), Convert.ToDouble(box1.ETextBox.Text), Picker.SelectedColor.ToString());
+                        knot1.ViewPort = this.ViewPort;
+                        knot1.Panel = this.Panel;
+                        knot1.PaintTube();
+                        this.Window.Knots.Add(knot1);
+                        // Knot.Color does not change Tube.Fill. The visible fill comes from the colour
+                        // string passed to the constructor.
+                        knot1.Color = this.Color;
 
-                    break;
-                case 2:
-                    Knot knot2 = new EpitrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box2.MTextBox.Text), Convert.ToDouble(box2.NTextBox.Text),
-                        Convert.ToDouble(box2.PTextBox.Text), Convert.ToDouble(box2.QTextBox.Text), Convert.ToDouble(box2.RTextBox.Text), Convert.ToDouble(box2.TTextBox.Text), Picker.SelectedColor.ToString());
-                    knot2.Panel = this.Panel;
-                    knot2.ViewPort = this.ViewPort;
-                    knot2.PaintTube();
-                    this.Window.Knots.Add(knot2);
-                    knot2.Color = this.Color;
+                        break;
+                    case 2:
+                        Knot knot2 = new EpitrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box2.MTextBox.Text), Convert.ToDouble(box2.NTextBox.Text),
+                            Convert.ToDouble(box2.PTextBox.Text), Convert.ToDouble(box2.QTextBox.Text), Convert.ToDouble(box2.RTextBox.Text), Convert.ToDouble(box2.TTextBox.Text), Picker.SelectedColor.ToString());
+                        knot2.Panel = this.Panel;
+                        knot2.ViewPort = this.ViewPort;
+                        knot2.PaintTube();
+                        this.Window.Knots.Add(knot2);
+                        knot2.Color = this.Color;
 
-                    break;
-                case 3:
-                    Knot knot3 = new TorusKnot(NameTextBox.Text, Panel, Convert.ToDouble(box3.PTextBox.Text), Convert.ToDouble(box3.QTextBox.Text),
-                        Convert.ToDouble(box3.RTextBox.Text), Picker.SelectedColor.ToString());
+                        break;
+                    case 3:
+                        Knot knot3 = new TorusKnot(NameTextBox.Text, Panel, Convert.ToDouble(box3.PTextBox.Text), Convert.ToDouble(box3.QTextBox.Text),
+                            Convert.ToDouble(box3.RTextBox.Text), Picker.SelectedColor.ToString());
 
-                    knot3.Panel = this.Panel;
-                    knot3.ViewPort = this.ViewPort;
-                    knot3.PaintTube();
-                    this.Window.Knots.Add(knot3);
-                    knot3.Color = this.Color;
+                        knot3.Panel = this.Panel;
+                        knot3.ViewPort = this.ViewPort;
+                        knot3.PaintTube();
+                        this.Window.Knots.Add(knot3);
+                        knot3.Color = this.Color;
 
-                    break;
-                default:
-                    this.Close();
-                    break;
+                        break;
+                    default:
+                        this.Close();
+                        break;
+                }
+            }
+            catch (FormatException)
+            {
+                System.Windows.MessageBox.Show("Parameters must be numbers");
             }
 
         }
@@ -332,7 +346,8 @@ namespace Knots.Controls
         ///<param name="e"> event</param>
         private void ColorBtn_Click(object sender, RoutedEventArgs e)
         {
-            ColorPicker cPicker = new ColorPicker();
+            // The dialog's own picker, which is in the visual tree, so that it can show.
+            ColorPicker cPicker = Picker;
             cPicker.IsOpen = true;
         }
         ///<summary>

@@ -230,11 +230,11 @@ namespace Knots.KnotReps
         public override void CreatePoints()
         {
             // Ten times the usual point count, since the trochoid term turns at a rate unrelated
-            // to u and needs the extra samples to stay smooth. A must not be zero, because it
-            // divides (A - B) in the second term; the sliders allow 0.
+            // to u and needs the extra samples to stay smooth. The rolling radius B must not be
+            // zero, because it divides (A - B) in the second term; the sliders allow 0.
             KnotPoints = CreatePath(Min, Max, Points * 10,
-                                    u => (A - B) * Math.Cos(u) + C * Math.Cos((A - B) * u / A),
-                                    u => (A - B) * Math.Sin(u) - C * Math.Sin((A - B) * u / A),
+                                    u => (A - B) * Math.Cos(u) + C * Math.Cos((A - B) * u / B),
+                                    u => (A - B) * Math.Sin(u) - C * Math.Sin((A - B) * u / B),
                                     u => D * Math.Sin(E * u));
             Tube.Path = KnotPoints;
         }

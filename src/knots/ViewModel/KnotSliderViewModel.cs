@@ -34,9 +34,9 @@ namespace Knots.ViewModel
             get { return m_model.Property; }
             set 
             { 
-                // Only raises the notification; the model value is left unchanged.
                 if(m_model.Property != value)
                 {
+                    m_model.Property = value;
                     InvokePropertyChanged("Property");
                 }
             }
@@ -46,9 +46,9 @@ namespace Knots.ViewModel
             get { return m_model.Min; }
             set 
             { 
-                // Only raises the notification; the model value is left unchanged.
                 if(m_model.Min != value)
                 {
+                    m_model.Min = value;
                     InvokePropertyChanged("Min");
                 }
             }
@@ -58,9 +58,9 @@ namespace Knots.ViewModel
             get { return m_model.Max; }
             set 
             { 
-                // Only raises the notification; the model value is left unchanged.
                 if(m_model.Max != value)
                 {
+                    m_model.Max = value;
                     InvokePropertyChanged("Max");
                 }
             }

@@ -28,9 +28,9 @@ namespace Knots.ViewModel
             get { return m_model.P; }
             set
             {
-                // Only raises the notification; the model value is left unchanged.
                 if (m_model.P != value)
                 {
+                    m_model.P = value;
                     InvokePropertyChanged("P");
                 }
             }
@@ -40,9 +40,9 @@ namespace Knots.ViewModel
             get { return m_model.Q; }
             set
             {
-                // Only raises the notification; the model value is left unchanged.
                 if (m_model.Q != value)
                 {
+                    m_model.Q = value;
                     InvokePropertyChanged("Q");
                 }
             }
@@ -52,9 +52,9 @@ namespace Knots.ViewModel
             get { return m_model.InnerR; }
             set
             {
-                // Only raises the notification; the model value is left unchanged.
                 if (m_model.InnerR != value)
                 {
+                    m_model.InnerR = value;
                     InvokePropertyChanged("InnerR");
                 }
             }
@@ -64,9 +64,9 @@ namespace Knots.ViewModel
             get { return m_model.OuterR; }
             set
             {
-                // Only raises the notification; the model value is left unchanged.
                 if (m_model.OuterR != value)
                 {
+                    m_model.OuterR = value;
                     InvokePropertyChanged("OuterR");
                 }
             }
