@@ -666,14 +666,12 @@ namespace Knots
         /// </summary>
         private void Place()
         {
+            Point3D centre = new Point3D(this.X, this.Y, this.Z);
             Transform3DGroup group = new Transform3DGroup();
             group.Children.Add(new TranslateTransform3D(X, Y, Z));
-            AxisAngleRotation3D xrot = new AxisAngleRotation3D(new Vector3D(1, 0, 0), this.Xrot);
-            group.Children.Add(new RotateTransform3D(xrot, new Point3D(this.X, this.Y, this.Z)));
-            AxisAngleRotation3D yrot = new AxisAngleRotation3D(new Vector3D(0, 1, 0), this.Yrot);
-            group.Children.Add(new RotateTransform3D(yrot, new Point3D(this.X, this.Y, this.Z)));
-            AxisAngleRotation3D zrot = new AxisAngleRotation3D(new Vector3D(0, 0, 1), this.Zrot);
-            group.Children.Add(new RotateTransform3D(zrot, new Point3D(this.X, this.Y, this.Z)));
+            group.Children.Add(new RotateTransform3D(new AxisAngleRotation3D(new Vector3D(1, 0, 0), this.Xrot), centre));
+            group.Children.Add(new RotateTransform3D(new AxisAngleRotation3D(new Vector3D(0, 1, 0), this.Yrot), centre));
+            group.Children.Add(new RotateTransform3D(new AxisAngleRotation3D(new Vector3D(0, 0, 1), this.Zrot), centre));
             tube.Transform = group;
         }
         /// <summary>
