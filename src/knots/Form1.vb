@@ -50,10 +50,9 @@ Public Class Form1
 
                 rapp_x1 = Me.Width() / 240
                 rapp_y1 = Me.Height() / 320
-                ' Landscape uses a 320x240 base. Here rapp_y2 scales x and rapp_x2 scales y, as
-                ' Label5's position below shows.
-                rapp_y2 = Me.Width() / 320
-                rapp_x2 = Me.Height() / 240
+                ' Landscape uses a 320x240 base.
+                rapp_x2 = Me.Width() / 320
+                rapp_y2 = Me.Height() / 240
 
                 ' Orientation comes from the screen bounds, not from the form size.
                 If Screen.PrimaryScreen.Bounds.Height > Screen.PrimaryScreen.Bounds.Width Then
@@ -97,7 +96,7 @@ Public Class Form1
                 Else
                     ' Landscape only moves Label5 and shows Panel2 over the form. The portrait
                     ' controls keep whatever positions they were last given.
-                    Label5.Location = New Point(46 * rapp_y2, 110 * rapp_x2)
+                    Label5.Location = New Point(46 * rapp_x2, 110 * rapp_y2)
                     ' Panel2 is first in the form's Controls collection, so it draws above the
                     ' other panels.
                     Panel2.Visible = True
@@ -109,8 +108,8 @@ Public Class Form1
 
                 rapp_x1 = Me.Width() / 240
                 rapp_y1 = Me.Height() / 400
-                rapp_y2 = Me.Width() / 400
-                rapp_x2 = Me.Height() / 240
+                rapp_x2 = Me.Width() / 400
+                rapp_y2 = Me.Height() / 240
 
                 If Screen.PrimaryScreen.Bounds.Height > Screen.PrimaryScreen.Bounds.Width Then
                     Panel2.Visible = False
@@ -150,7 +149,7 @@ Public Class Form1
                     PictureBox21.Location = New Point(95 * rapp_x1, 370 * rapp_y1)
                     PictureBox22.Location = New Point(95 * rapp_x1, 370 * rapp_y1)
                 Else
-                    Label5.Location = New Point(86 * rapp_y2, 110 * rapp_x2)
+                    Label5.Location = New Point(86 * rapp_x2, 110 * rapp_y2)
                     Panel2.Visible = True
                 End If
 

@@ -1,4 +1,3 @@
-Imports System.Drawing
 NameSpace knots
 ''' <summary>
 ''' Shows one knot chosen in Form2: its name, a sequence of step photos with previous, next and
@@ -287,10 +286,10 @@ Public Class Form3
     End Sub
 
     ''' <summary>
-    ''' Handles MouseDown, despite its name. PictureBox1a and PictureBox2a share one location, so
-    ''' swapping their visibility shows the pressed image of the close button.
+    ''' PictureBox1a and PictureBox2a share one location, so swapping their visibility shows the
+    ''' pressed image of the close button.
     ''' </summary>
-    Private Sub PictureBox1a_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1a.MouseDown
+    Private Sub PictureBox1a_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1a.MouseDown
 
         PictureBox1a.Visible = False
         PictureBox2a.Visible = True
@@ -299,7 +298,7 @@ Public Class Form3
     ''' <summary>
     ''' On release the normal image comes back and the form closes.
     ''' </summary>
-    Private Sub PictureBox1a_MouseUp1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1a.MouseUp
+    Private Sub PictureBox1a_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1a.MouseUp
         PictureBox1a.Visible = True
         PictureBox2a.Visible = False
         Me.Close()
