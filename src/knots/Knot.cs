@@ -565,12 +565,9 @@ namespace Knots
             // skipped, and red, green and blue follow. For example, "#FF1E90FF" gives r=30, g=144,
             // b=255. A shorter string throws ArgumentOutOfRangeException, and non-hex digits throw
             // FormatException.
-            string R = Colo.ToString().Substring(3, 2);
-            Byte r = Byte.Parse(R, System.Globalization.NumberStyles.HexNumber);
-            string G = Colo.ToString().Substring(5, 2);
-            Byte g = Byte.Parse(G, System.Globalization.NumberStyles.HexNumber);
-            string B = Colo.ToString().Substring(7, 2);
-            Byte b = Byte.Parse(B, System.Globalization.NumberStyles.HexNumber);
+            Byte r = Byte.Parse(Colo.Substring(3, 2), System.Globalization.NumberStyles.HexNumber);
+            Byte g = Byte.Parse(Colo.Substring(5, 2), System.Globalization.NumberStyles.HexNumber);
+            Byte b = Byte.Parse(Colo.Substring(7, 2), System.Globalization.NumberStyles.HexNumber);
 
             return Color.FromRgb(r, g, b);
         }
@@ -653,7 +650,7 @@ namespace Knots
                     Place();
                     break;
                 case "Diameter":
-                    this.Diameter = (double)val;
+                    this.Diameter = val;
                     this.Tube.Diameter = val;
 
                     break;

@@ -77,14 +77,11 @@ namespace Knots
         }
 
         /// <summary>
-        /// The width follows the height at a 5:4 ratio; a row 480 high gives a width of 600. The
-        /// later width assignment overwrites the earlier one and yields the same value.
+        /// The width follows the height at a 5:4 ratio; a row 480 high gives a width of 600.
         /// </summary>
         private void Window_SizeChanged(object sender, SizeChangedEventArgs e)
         {
-            // keep ration 5 x 4
             MainViewPort.Height = ViewPortRow.ActualHeight;
-            MainViewPort.Width = (5 * ViewPortR.ActualHeight) / 4;
             MainViewPort.Width = (5 * MainViewPort.Height) / 4;
         }
 
@@ -250,13 +247,11 @@ namespace Knots
         {
             SaveFileDialog sfd = new SaveFileDialog();
             sfd.Filter = "xml files (*.xml)|*.xml";
-            String filename = "";
             sfd.ShowDialog();
-            filename = sfd.FileName;
             // An empty name means the dialog was cancelled, and nothing is written.
             if (sfd.FileName != "")
             {
-                SceneToXml(filename);
+                SceneToXml(sfd.FileName);
             }
         }
 

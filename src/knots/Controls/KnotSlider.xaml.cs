@@ -36,12 +36,10 @@ namespace Knots.Controls
         
         private void PropSlider_ValueChanged(object sender, RoutedPropertyChangedEventArgs<double> e)
         {
-            Slider sli = (Slider) sender;
-
             // Refreshed first so a Knot assigned after construction reaches the view model before
             // Value triggers a rebuild.
             this.Model.Knot = Knot;
-            model.Value = sli.Value;
+            model.Value = ((Slider)sender).Value;
         }
     }
 }

@@ -347,8 +347,7 @@ namespace Knots.Controls
         private void ColorBtn_Click(object sender, RoutedEventArgs e)
         {
             // The dialog's own picker, which is in the visual tree, so that it can show.
-            ColorPicker cPicker = Picker;
-            cPicker.IsOpen = true;
+            Picker.IsOpen = true;
         }
         ///<summary>
         /// Color changed event

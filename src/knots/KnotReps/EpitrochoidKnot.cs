@@ -282,22 +282,22 @@ namespace Knots.KnotReps
             switch (name)
             {
                 case "Parameter M":
-                    this.M = (double)val;
+                    this.M = val;
                     break;
                 case "Parameter N":
-                    this.N = (double)val;
+                    this.N = val;
                     break;
                 case "Parameter P":
-                    this.P = (double)val;
+                    this.P = val;
                     break;
                 case "Parameter Q":
-                    this.Q = (double)val;
+                    this.Q = val;
                     break;
                 case "Parameter H":
-                    this.H = (double)val;
+                    this.H = val;
                     break;
                 case "Parameter T":
-                    this.T = (double)val;
+                    this.T = val;
                     break;
             }
         }
