@@ -558,16 +558,16 @@ namespace Knots
         ///<summary>
         /// parsing to color
         ///</summary>
-        ///<param name="Colo"> color</param>
-        private Color ParseColor(string Colo)
+        ///<param name="colour"> color</param>
+        private Color ParseColor(string colour)
         {
             // The input is expected as "#AARRGGBB": index 0 is '#', indices 1-2 are alpha and
             // skipped, and red, green and blue follow. For example, "#FF1E90FF" gives r=30, g=144,
             // b=255. A shorter string throws ArgumentOutOfRangeException, and non-hex digits throw
             // FormatException.
-            Byte r = Byte.Parse(Colo.Substring(3, 2), System.Globalization.NumberStyles.HexNumber);
-            Byte g = Byte.Parse(Colo.Substring(5, 2), System.Globalization.NumberStyles.HexNumber);
-            Byte b = Byte.Parse(Colo.Substring(7, 2), System.Globalization.NumberStyles.HexNumber);
+            Byte r = Byte.Parse(colour.Substring(3, 2), System.Globalization.NumberStyles.HexNumber);
+            Byte g = Byte.Parse(colour.Substring(5, 2), System.Globalization.NumberStyles.HexNumber);
+            Byte b = Byte.Parse(colour.Substring(7, 2), System.Globalization.NumberStyles.HexNumber);
 
             return Color.FromRgb(r, g, b);
         }

@@ -27,10 +27,10 @@ namespace Knots.Controls
             DataContext = this;
         }
 
-        public DeleteKnotWindow(string[] kntz)
+        public DeleteKnotWindow(string[] knotNames)
         {
             InitializeComponent();
-            this.Knots = kntz;
+            this.Knots = knotNames;
 	    DataContext = this;
         }
 

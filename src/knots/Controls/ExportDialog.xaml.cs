@@ -15,11 +15,11 @@ namespace Knots.Controls
     /// </summary>
     public partial class ExportDialog : Window
     {
-        private string[] types;
+        private string[] resolutions;
         private HelixViewport3D viewPort;
 
         public HelixViewport3D ViewPort { get => viewPort; set => viewPort = value; }
-        public string[] Types { get => types; set => types = value; }
+        public string[] Resolutions { get => resolutions; set => resolutions = value; }
         public MainWindow Wnd { get; set; }
         private string fileName = "";
 
@@ -27,7 +27,7 @@ namespace Knots.Controls
         {
             InitializeComponent();
 	    // Resolution choices offered to the user; each entry is width "x" height in pixels.
-	    Types = new string[] { "640x400", "1024x640", "1920x1200", "3440x2146"};
+	    Resolutions = new string[] { "640x400", "1024x640", "1920x1200", "3440x2146"};
             // Set after Types so the binding picks up the filled array when the context is
             // assigned.
             this.DataContext = this;

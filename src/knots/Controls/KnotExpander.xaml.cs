@@ -21,7 +21,7 @@ namespace Knots.Controls
             this.ContentPanel = PropertiesPanel;
         }
 
-        public KnotExpander(string nam, Knot kno)
+        public KnotExpander(string name, Knot knot)
         {
             // Background is set before the XAML loads.
             this.Background = System.Windows.Media.Brushes.White;
@@ -31,8 +31,8 @@ namespace Knots.Controls
             GroupBox gb = new GroupBox();
             gb.Content = ContentPanel;
             gb.Header = "Ctrols";
-            this.Knot = kno;
-            MainExpander.Header = nam;
+            this.Knot = knot;
+            MainExpander.Header = name;
         }
 
         /// <summary>

@@ -25,10 +25,10 @@ namespace Knots.Controls
             this.DataContext = this.Model;
         }
 
-        public KnotSlider(string name, double minV, double maxV, double vV)
+        public KnotSlider(string name, double min, double max, double value)
         {
             InitializeComponent();
-            this.Model = new KnotSliderViewModel(name, minV, maxV, vV);
+            this.Model = new KnotSliderViewModel(name, min, max, value);
             // Knot is still null here; it is copied again on each slider change.
             this.Model.Knot = Knot;
             this.DataContext = this.Model;

@@ -37,35 +37,35 @@ namespace Knots.Controls
         ///<summary>
         /// Toroid values
         ///</summary>
-        private ToroidValuesGrid val;
+        private ToroidValuesGrid toroidValues;
         ///<summary>
         /// Toroid boxes
         ///</summary>
-        private ToroidBoxesGrid box;
+        private ToroidBoxesGrid toroidBoxes;
         ///<summary>
         /// Trochoid values
         ///</summary>
-        private TrochoidValuesGrid val1;
+        private TrochoidValuesGrid trochoidValues;
         ///<summary>
         /// Trochoid boxes
         ///</summary>
-        private TrochoidBoxesGrid box1;
+        private TrochoidBoxesGrid trochoidBoxes;
         ///<summary>
         /// Epitrochoid values
         ///</summary>
-        private EpitrochoidValuesGrid val2;
+        private EpitrochoidValuesGrid epitrochoidValues;
         ///<summary>
         /// Epitrochoid boxes
         ///</summary>
-        private EpitrochoidBoxesGrid box2;
+        private EpitrochoidBoxesGrid epitrochoidBoxes;
         ///<summary>
         /// Torus values
         ///</summary>
-        private TorusValuesGrid val3;
+        private TorusValuesGrid torusValues;
         ///<summary>
         /// Torus boxes
         ///</summary>
-        private TorusBoxesGrid box3;
+        private TorusBoxesGrid torusBoxes;
         ///<summary>
         /// Color of a knot
         ///</summary>
@@ -192,16 +192,16 @@ namespace Knots.Controls
                         // dialog grows by the same amount as the row: 240 + 180 = 420.
                         InsertRow.Height = new GridLength(180);
                         MainDialog.Height = this.stdSize + InsertRow.Height.Value;
-                        val = new ToroidValuesGrid();
-                        box = new ToroidBoxesGrid();
-                        MainGrid.Children.Add(val);
-                        MainGrid.Children.Add(box);
+                        toroidValues = new ToroidValuesGrid();
+                        toroidBoxes = new ToroidBoxesGrid();
+                        MainGrid.Children.Add(toroidValues);
+                        MainGrid.Children.Add(toroidBoxes);
                         // Value grids go in column 1 under the labels and box grids in column 3
                         // under the inputs, both in the inserted row 5.
-                        Grid.SetColumn(val, 1);
-                        Grid.SetRow(val, 5);
-                        Grid.SetColumn(box, 3);
-                        Grid.SetRow(box, 5);
+                        Grid.SetColumn(toroidValues, 1);
+                        Grid.SetRow(toroidValues, 5);
+                        Grid.SetColumn(toroidBoxes, 3);
+                        Grid.SetRow(toroidBoxes, 5);
                         break;
                     }
                 /// <summary>
@@ -212,14 +212,14 @@ namespace Knots.Controls
                         // 240 + 215 = 455 for the Trochoid parameters.
                         InsertRow.Height = new GridLength(215);
                         MainDialog.Height = this.stdSize + InsertRow.Height.Value;
-                        val1 = new TrochoidValuesGrid();
-                        box1 = new TrochoidBoxesGrid();
-                        MainGrid.Children.Add(val1);
-                        MainGrid.Children.Add(box1);
-                        Grid.SetColumn(val1, 1);
-                        Grid.SetRow(val1, 5);
-                        Grid.SetColumn(box1, 3);
-                        Grid.SetRow(box1, 5);
+                        trochoidValues = new TrochoidValuesGrid();
+                        trochoidBoxes = new TrochoidBoxesGrid();
+                        MainGrid.Children.Add(trochoidValues);
+                        MainGrid.Children.Add(trochoidBoxes);
+                        Grid.SetColumn(trochoidValues, 1);
+                        Grid.SetRow(trochoidValues, 5);
+                        Grid.SetColumn(trochoidBoxes, 3);
+                        Grid.SetRow(trochoidBoxes, 5);
                         break;
                     }
                 /// <summary>
@@ -230,14 +230,14 @@ namespace Knots.Controls
                         // 240 + 260 = 500 for the six Epitrochoid parameters.
                         InsertRow.Height = new GridLength(260);
                         MainDialog.Height = this.stdSize + InsertRow.Height.Value;
-                        val2 = new EpitrochoidValuesGrid();
-                        box2 = new EpitrochoidBoxesGrid();
-                        MainGrid.Children.Add(val2);
-                        MainGrid.Children.Add(box2);
-                        Grid.SetColumn(val2, 1);
-                        Grid.SetRow(val2, 5);
-                        Grid.SetColumn(box2, 3);
-                        Grid.SetRow(box2, 5);
+                        epitrochoidValues = new EpitrochoidValuesGrid();
+                        epitrochoidBoxes = new EpitrochoidBoxesGrid();
+                        MainGrid.Children.Add(epitrochoidValues);
+                        MainGrid.Children.Add(epitrochoidBoxes);
+                        Grid.SetColumn(epitrochoidValues, 1);
+                        Grid.SetRow(epitrochoidValues, 5);
+                        Grid.SetColumn(epitrochoidBoxes, 3);
+                        Grid.SetRow(epitrochoidBoxes, 5);
                         break;
                     }
                 /// <summary>
@@ -248,14 +248,14 @@ namespace Knots.Controls
                         // 240 + 125 = 365 for the three Torus parameters.
                         InsertRow.Height = new GridLength(125);
                         MainDialog.Height = this.stdSize + InsertRow.Height.Value;
-                        val3 = new TorusValuesGrid();
-                        box3 = new TorusBoxesGrid();
-                        MainGrid.Children.Add(val3);
-                        MainGrid.Children.Add(box3);
-                        Grid.SetColumn(val3, 1);
-                        Grid.SetRow(val3, 5);
-                        Grid.SetColumn(box3, 3);
-                        Grid.SetRow(box3, 5);
+                        torusValues = new TorusValuesGrid();
+                        torusBoxes = new TorusBoxesGrid();
+                        MainGrid.Children.Add(torusValues);
+                        MainGrid.Children.Add(torusBoxes);
+                        Grid.SetColumn(torusValues, 1);
+                        Grid.SetRow(torusValues, 5);
+                        Grid.SetColumn(torusBoxes, 3);
+                        Grid.SetRow(torusBoxes, 5);
                         break;
                     }
             }
@@ -285,8 +285,8 @@ namespace Knots.Controls
                 switch (Combo.SelectedIndex)
                 {
                     case 0:
-                        Knot knot = new ToroidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box.PTextBox.Text), Convert.ToDouble(box.QTextBox.Text),
-                            Convert.ToDouble(box.InnerTextBox.Text), Convert.ToDouble(box.OuterTextBox.Text), Picker.SelectedColor.ToString());
+                        Knot knot = new ToroidKnot(NameTextBox.Text, Panel, Convert.ToDouble(toroidBoxes.PTextBox.Text), Convert.ToDouble(toroidBoxes.QTextBox.Text),
+                            Convert.ToDouble(toroidBoxes.InnerTextBox.Text), Convert.ToDouble(toroidBoxes.OuterTextBox.Text), Picker.SelectedColor.ToString());
                         // ViewPort must be set before PaintTube, because PaintTube adds the tube to
                         // that viewport.
                         knot.ViewPort = this.ViewPort;
@@ -296,8 +296,8 @@ namespace Knots.Controls
 
                         break;
                     case 1:
-                        Knot knot1 = new TrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box1.ATextBox.Text), Convert.ToDouble(box1.BTextBox.Text),
-                            Convert.ToDouble(box1.CTextBox.Text), Convert.ToDouble(box1.DTextBox.Text), Convert.ToDouble(box1.ETextBox.Text), Picker.SelectedColor.ToString());
+                        Knot knot1 = new TrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(trochoidBoxes.ATextBox.Text), Convert.ToDouble(trochoidBoxes.BTextBox.Text),
+                            Convert.ToDouble(trochoidBoxes.CTextBox.Text), Convert.ToDouble(trochoidBoxes.DTextBox.Text), Convert.ToDouble(trochoidBoxes.ETextBox.Text), Picker.SelectedColor.ToString());
                         knot1.ViewPort = this.ViewPort;
                         knot1.Panel = this.Panel;
                         knot1.PaintTube();
@@ -308,8 +308,8 @@ namespace Knots.Controls
 
                         break;
                     case 2:
-                        Knot knot2 = new EpitrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(box2.MTextBox.Text), Convert.ToDouble(box2.NTextBox.Text),
-                            Convert.ToDouble(box2.PTextBox.Text), Convert.ToDouble(box2.QTextBox.Text), Convert.ToDouble(box2.RTextBox.Text), Convert.ToDouble(box2.TTextBox.Text), Picker.SelectedColor.ToString());
+                        Knot knot2 = new EpitrochoidKnot(NameTextBox.Text, Panel, Convert.ToDouble(epitrochoidBoxes.MTextBox.Text), Convert.ToDouble(epitrochoidBoxes.NTextBox.Text),
+                            Convert.ToDouble(epitrochoidBoxes.PTextBox.Text), Convert.ToDouble(epitrochoidBoxes.QTextBox.Text), Convert.ToDouble(epitrochoidBoxes.HTextBox.Text), Convert.ToDouble(epitrochoidBoxes.TTextBox.Text), Picker.SelectedColor.ToString());
                         knot2.Panel = this.Panel;
                         knot2.ViewPort = this.ViewPort;
                         knot2.PaintTube();
@@ -318,8 +318,8 @@ namespace Knots.Controls
 
                         break;
                     case 3:
-                        Knot knot3 = new TorusKnot(NameTextBox.Text, Panel, Convert.ToDouble(box3.PTextBox.Text), Convert.ToDouble(box3.QTextBox.Text),
-                            Convert.ToDouble(box3.RTextBox.Text), Picker.SelectedColor.ToString());
+                        Knot knot3 = new TorusKnot(NameTextBox.Text, Panel, Convert.ToDouble(torusBoxes.PTextBox.Text), Convert.ToDouble(torusBoxes.QTextBox.Text),
+                            Convert.ToDouble(torusBoxes.RTextBox.Text), Picker.SelectedColor.ToString());
 
                         knot3.Panel = this.Panel;
                         knot3.ViewPort = this.ViewPort;

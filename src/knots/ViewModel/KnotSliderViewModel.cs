@@ -20,13 +20,13 @@ namespace Knots.ViewModel
             m_model = new KnotSliderModel();
         }
 
-        public KnotSliderViewModel(string pro, double mi, double ma, double val)
+        public KnotSliderViewModel(string property, double min, double max, double value)
         {
             m_model = new KnotSliderModel();
-            m_model.Property = pro;
-            m_model.Min = mi;
-            m_model.Max = ma;
-            m_model.Value = val;
+            m_model.Property = property;
+            m_model.Min = min;
+            m_model.Max = max;
+            m_model.Value = value;
         }
 
         public string Property

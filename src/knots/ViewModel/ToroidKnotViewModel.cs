@@ -14,13 +14,13 @@ namespace Knots.ViewModel
             m_model = new ToroidKnotModel(); 
         }
 
-        public ToroidKnotViewModel(double p, double q, double ir, double or)
+        public ToroidKnotViewModel(double p, double q, double innerR, double outerR)
         {
             m_model = new ToroidKnotModel();
             m_model.P = p;
             m_model.Q = q;
-            m_model.InnerR = ir;
-            m_model.OuterR = or;
+            m_model.InnerR = innerR;
+            m_model.OuterR = outerR;
         }
 
         public double P
