@@ -547,9 +547,6 @@ namespace Knots
         ///<param name="e"> event</param>
         private void Picker_SelectedColorChanged(object sender, RoutedPropertyChangedEventArgs<Color> e)
         {
-            /// <summary>
-            /// color assignment
-            /// </summary>
             this.Color = e.NewValue;
             // The colour is round-tripped through its "#AARRGGBB" string. ParseColor drops the
             // alpha, so the fill is always opaque.

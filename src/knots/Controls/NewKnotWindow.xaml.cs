@@ -5,10 +5,8 @@ using System.Windows.Media;
 using Xceed.Wpf;
 using HelixToolkit.Wpf;
 using Knots.KnotReps;
-using Knots.Controls;
 using System.Windows.Media.Media3D;
 
-using Logic = Knots.MainWindow;
 using Xceed.Wpf.Toolkit;
 
 namespace Knots.Controls
@@ -173,9 +171,6 @@ namespace Knots.Controls
         ///<param name="e"> event</param>
         private void ComboSelectionChanged(object sender, System.Windows.Controls.SelectionChangedEventArgs e)
         {
-            /// <summary>
-            /// Types of knots
-            /// </summary>
             // Grids of a family chosen before are taken out of row 5 first, so that only the new
             // ones show there.
             for (int i = MainGrid.Children.Count - 1; i >= 0; i--)
@@ -183,9 +178,7 @@ namespace Knots.Controls
                     MainGrid.Children.RemoveAt(i);
             switch (Combo.SelectedIndex)
             {
-                /// <summary>
-                /// Toroid
-                /// </summary>
+                // Toroid
                 case 0:
                     {
                         // Row 5 is InsertRow, which has zero height until a family is chosen. The
@@ -204,9 +197,7 @@ namespace Knots.Controls
                         Grid.SetRow(toroidBoxes, 5);
                         break;
                     }
-                /// <summary>
-                /// Trochoid
-                /// </summary>
+                // Trochoid
                 case 1:
                     {
                         // 240 + 215 = 455 for the Trochoid parameters.
@@ -222,9 +213,7 @@ namespace Knots.Controls
                         Grid.SetRow(trochoidBoxes, 5);
                         break;
                     }
-                /// <summary>
-                /// Epitrochoid
-                /// </summary>
+                // Epitrochoid
                 case 2:
                     {
                         // 240 + 260 = 500 for the six Epitrochoid parameters.
@@ -240,9 +229,7 @@ namespace Knots.Controls
                         Grid.SetRow(epitrochoidBoxes, 5);
                         break;
                     }
-                /// <summary>
-                /// Torus
-                /// </summary>
+                // Torus
                 case 3:
                     {
                         // 240 + 125 = 365 for the three Torus parameters.
@@ -356,9 +343,6 @@ namespace Knots.Controls
         ///<param name="e"> event</param>
         private void Color_Changed(object sender, RoutedPropertyChangedEventArgs<System.Windows.Media.Color> e)
         {
-            /// <summary>
-            /// color and submitted color change
-            /// </summary>
             Color = e.NewValue;
         }
         ///<summary>

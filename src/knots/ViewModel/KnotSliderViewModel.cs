@@ -7,7 +7,7 @@ namespace Knots.ViewModel
     /// </summary>
     public class KnotSliderViewModel : System.ComponentModel.INotifyPropertyChanged
     {
-        private Knots.Model.KnotSliderModel m_model;
+        private KnotSliderModel m_model;
         private Knot knot;
 
         public Knot Knot
