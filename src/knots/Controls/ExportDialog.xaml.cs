@@ -36,7 +36,7 @@ namespace Knots.Controls
         /// <summary>
         /// Lets the user choose the JPG target path and stores it for export.
         /// </summary>
-        private void DirectionBtn_Click(object sender, RoutedEventArgs e)
+        private void FileBtn_Click(object sender, RoutedEventArgs e)
         {
             Microsoft.Win32.SaveFileDialog dialog = new Microsoft.Win32.SaveFileDialog();
             dialog.Title = "Save file to...";
@@ -46,14 +46,14 @@ namespace Knots.Controls
             if (dialog.ShowDialog() == true && dialog.FileName.Length > 0)
             {
                 // Rebuilds the path with forward slashes, e.g. C:\out\a.jpg becomes C:/out/a.jpg.
-                string[] slsh = dialog.FileName.Split('\\');
-                StringBuilder file = new StringBuilder(slsh[0]);
-                for (int i = 1; i < slsh.Length; i++)
-                    file.Append("/").Append(slsh[i]);
-                DirectionBtn.Content = file.ToString();
+                string[] parts = dialog.FileName.Split('\\');
+                StringBuilder file = new StringBuilder(parts[0]);
+                for (int i = 1; i < parts.Length; i++)
+                    file.Append("/").Append(parts[i]);
+                FileBtn.Content = file.ToString();
                 // The stored name is read back from the button, so it matches the displayed path
                 // exactly.
-                fileName = DirectionBtn.Content.ToString();
+                fileName = FileBtn.Content.ToString();
             }
         }
 
