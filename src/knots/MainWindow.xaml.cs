@@ -17,7 +17,6 @@ namespace Knots
     {
         private List<Knot> knots;
         public List<Knot> Knots { get { return knots; } set { knots = value; } }
-        public RowDefinition ViewPortR;
         public ColumnDefinition ViewPortC;
 
         /// <summary>
@@ -30,7 +29,6 @@ namespace Knots
             MainViewPort.Width = colWidth;
             MainViewPort.Height = rowHeight;
 			
-			ViewPortR = ViewPortRow;
             ViewPortC = ViewPortColumn;
             Knots = new List<Knot>();
             // The scene starts with one knot: P 2, Q 3, R 5 makes a trefoil.
